@@ -1,4 +1,4 @@
-using CreatePurchaseInvoice.PurchaseInvoice;
+using PostOrderToInvoice.SystemService;
 using System;
 using System.Data;
 using System.IO;

@@ -264,22 +264,22 @@ namespace getDocument
 
         }
 
-        public static bool HasProperty(this SystemService.Create_Purchase_Invoice obj, string propertyName)
+        public static bool HasProperty(this PostOrderToInvoice.SystemService.Create_Purchase_Invoice obj, string propertyName)
         {
             return obj.GetType().GetProperty(propertyName) != null;
         }
 
-        public static bool HasProperty(this SystemService.Purch_Invoice_Line obj, string propertyName)
+        public static bool HasProperty(this PostOrderToInvoice.SystemService.Purch_Invoice_Line obj, string propertyName)
         {
             return obj.GetType().GetProperty(propertyName) != null;
         }
 
-        public static bool HasProperty(this SystemService.PurchaseOrder obj, string propertyName)
+        public static bool HasProperty(this PostOrderToInvoice.SystemService.PurchaseOrder obj, string propertyName)
         {
             return obj.GetType().GetProperty(propertyName) != null;
         }
 
-        public static bool HasProperty(this SystemService.Purchase_Order_Line obj, string propertyName)
+        public static bool HasProperty(this PostOrderToInvoice.SystemService.Purchase_Order_Line obj, string propertyName)
         {
             return obj.GetType().GetProperty(propertyName) != null;
         }

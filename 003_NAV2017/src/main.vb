@@ -726,6 +726,7 @@ Public Class main
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
+        splash.Close()
 
     End Sub
 

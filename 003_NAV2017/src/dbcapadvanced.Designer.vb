@@ -51,6 +51,7 @@ Partial Class dbcapadvanced
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.backbutton = New System.Windows.Forms.Button()
         Me.check = New System.Windows.Forms.TextBox()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.queuemanagement.SuspendLayout()
         CType(Me.TrackBar5, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TrackBar1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -349,12 +350,20 @@ Partial Class dbcapadvanced
         Me.check.TabIndex = 144
         Me.check.Visible = False
         '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripProgressBar1, Me.ToolStripStatusLabel2})
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.SizingGrip = False
+        Me.StatusStrip1.TabIndex = 145
+        '
         'dbcapadvanced
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(599, 284)
+        Me.ClientSize = New System.Drawing.Size(599, 306)
         Me.ControlBox = False
+        Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.check)
         Me.Controls.Add(Me.backbutton)
         Me.Controls.Add(Me.nextbutton)
@@ -410,4 +419,5 @@ Partial Class dbcapadvanced
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents backbutton As System.Windows.Forms.Button
     Friend WithEvents check As System.Windows.Forms.TextBox
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
 End Class

@@ -48,7 +48,7 @@ Public Class dbcapadvanced
         Me.FolderBrowserDialog1.ShowDialog()
         Me.importfolder.Text = Me.FolderBrowserDialog1.SelectedPath
 
-        If Me.importfolder.Text.Contains("\") Then
+        If Me.importfolder.Text.Contains(Path.DirectorySeparatorChar) Then
             Me.ToolStripStatusLabel2.Text = "PDF Folder Directory confirmed."
             Me.pdfpollingapplybutton.Enabled = True
             Me.Update()

@@ -635,7 +635,7 @@ Public Class main
 
                 Try
                     Dim startInfoDbCapComms = New ProcessStartInfo()
-                    startInfoDbCapComms.FileName = Quote(Quote(dbcapturedir.Text & "\DbCapture Communications Server\DbCapCommsNAV.exe"))
+                    startInfoDbCapComms.FileName = dbcapturedir.Text & "\DbCapture Communications Server\DbCapCommsNAV.exe"
                     startInfoDbCapComms.Arguments = "-debug 31499@any -queueupdate"
                     startInfoDbCapComms.WindowStyle = ProcessWindowStyle.Hidden
                     Process.Start(startInfoDbCapComms)

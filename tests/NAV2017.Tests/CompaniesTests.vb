@@ -4,22 +4,15 @@ Imports Microsoft.Win32
 
 ' Needs the SQL Server stand-in on localhost (user sa, password Stand1n!), as test.sh starts it.
 Public Class CompaniesTests
-    Implements IDisposable
+    Inherits WizardTest
 
-    Private Const KeyName As String = "SOFTWARE\JALVERIA Limited\NAV2017"
-    Private ReadOnly existed As Boolean = Registry.LocalMachine.OpenSubKey(KeyName) IsNot Nothing
-    Private ReadOnly key As RegistryKey = Registry.LocalMachine.CreateSubKey(KeyName)
-    Private ReadOnly saved As New Dictionary(Of String, Object)
-    Private ReadOnly home As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly key As RegistryKey = Registry.LocalMachine.CreateSubKey(KeyPath)
     Private Const nav As String = "CompaniesTestNav"
 
     Public Sub New()
-        For Each n In key.GetValueNames()
-            saved(n) = key.GetValue(n)
-        Next
-        Directory.CreateDirectory(Path.Combine(home, "DbLogin"))
+        Directory.CreateDirectory(Path.Combine(temp, "DbLogin"))
         Users("zoe", "guest", "bob", "default_user", "amy")
-        For Each v In {"SQLINSTANCE=localhost", "DATABASE=" & nav, "SQLUNAME=sa", "SQLPWORD=Stand1n!", "V1HOMEDIR=" & home}
+        For Each v In {"SQLINSTANCE=localhost", "DATABASE=" & nav, "SQLUNAME=sa", "SQLPWORD=Stand1n!", "V1HOMEDIR=" & temp}
             key.SetValue(v.Split("="c)(0), v.Split("="c)(1))
         Next
         Sql(nav, "DROP TABLE IF EXISTS [dbo].[Company]; CREATE TABLE [dbo].[Company] ([Name] nvarchar(30) NOT NULL); INSERT INTO [dbo].[Company] ([Name]) VALUES ('Alpha'), ('Beta')")
@@ -27,25 +20,8 @@ Public Class CompaniesTests
             "INSERT INTO dbo.DBA__FILTER_MAP (UNAME, KEYVALUE) VALUES ('zoe', 'Beta')")
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Dispose()
-        Next
-        If existed Then
-            For Each n In key.GetValueNames()
-                If Not saved.ContainsKey(n) Then key.DeleteValue(n)
-            Next
-            For Each v In saved
-                key.SetValue(v.Key, v.Value)
-            Next
-        Else
-            Registry.LocalMachine.DeleteSubKeyTree(KeyName)
-        End If
-        Directory.Delete(home, True)
-    End Sub
-
     Private Sub Users(ParamArray names As String())
-        File.WriteAllText(Path.Combine(home, "DbLogin", "userlist.xml"),
+        File.WriteAllText(Path.Combine(temp, "DbLogin", "userlist.xml"),
             "<USERLIST>" & String.Concat(names.Select(Function(n) "<USER name=""" & n & """/>")) & "</USERLIST>")
     End Sub
 

@@ -2,38 +2,7 @@ Imports System.Linq
 Imports Microsoft.Win32
 
 Public Class MainTests
-    Implements IDisposable
-
-    Private Const KeyPath = "SOFTWARE\JALVERIA Limited\NAV2017"
-    Private ReadOnly saved As Dictionary(Of String, Object)
-    Private ReadOnly temp As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-
-    Public Sub New()
-        Directory.CreateDirectory(temp)
-        Using k = Registry.LocalMachine.OpenSubKey(KeyPath)
-            If k IsNot Nothing Then saved = k.GetValueNames().ToDictionary(Function(n) n, Function(n) k.GetValue(n))
-        End Using
-        Registry.LocalMachine.DeleteSubKeyTree(KeyPath, False)
-    End Sub
-
-    Private Shared Sub CloseForms()
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Dispose()
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseForms()
-        Registry.LocalMachine.DeleteSubKeyTree(KeyPath, False)
-        If saved IsNot Nothing Then
-            Using k = Registry.LocalMachine.CreateSubKey(KeyPath)
-                For Each v In saved
-                    k.SetValue(v.Key, v.Value)
-                Next
-            End Using
-        End If
-        Directory.Delete(temp, True)
-    End Sub
+    Inherits WizardTest
 
     Private Shared Function Stored(name As String) As String
         Using k = Registry.LocalMachine.OpenSubKey(KeyPath)

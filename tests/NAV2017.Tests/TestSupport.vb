@@ -1,4 +1,5 @@
 Imports System.Linq
+Imports Microsoft.Win32
 
 ' Drives the wizard's modal dialogs (message boxes, file dialogs) from a test: a timer on the UI thread
 ' keeps ticking inside the modal loop and answers each dialog as it opens.
@@ -37,3 +38,40 @@ Module TestSupport
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 End Module
+
+' A wizard test starts with no wizard registry key and no open form, in a temporary folder of its own;
+' afterwards the forms are disposed and the key is put back as it was.
+Public MustInherit Class WizardTest
+    Implements IDisposable
+
+    Protected Const KeyPath As String = "SOFTWARE\JALVERIA Limited\NAV2017"
+    Protected ReadOnly temp As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly saved As Dictionary(Of String, Object)
+
+    Protected Sub New()
+        Directory.CreateDirectory(temp)
+        Using k = Registry.LocalMachine.OpenSubKey(KeyPath)
+            If k IsNot Nothing Then saved = k.GetValueNames().ToDictionary(Function(n) n, Function(n) k.GetValue(n))
+        End Using
+        Registry.LocalMachine.DeleteSubKeyTree(KeyPath, False)
+    End Sub
+
+    Protected Shared Sub CloseForms()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        CloseForms()
+        Registry.LocalMachine.DeleteSubKeyTree(KeyPath, False)
+        If saved IsNot Nothing Then
+            Using k = Registry.LocalMachine.CreateSubKey(KeyPath)
+                For Each v In saved
+                    k.SetValue(v.Key, v.Value)
+                Next
+            End Using
+        End If
+        Directory.Delete(temp, True)
+    End Sub
+End Class

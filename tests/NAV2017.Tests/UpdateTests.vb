@@ -4,30 +4,24 @@ Imports Microsoft.Win32
 ' An existing integration: updatesystem and the forms it leads to. Each test writes its own registry
 ' values and files under a temporary folder and removes them afterwards.
 Public Class UpdateTests
-    Implements IDisposable
+    Inherits WizardTest
 
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "nav2017-update-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly home As String = Path.Combine(dir, "home")
-    Private ReadOnly log As String = Path.Combine(dir, "services.log")
+    Private ReadOnly home As String = Path.Combine(temp, "home")
+    Private ReadOnly log As String = Path.Combine(temp, "services.log")
     Private ReadOnly oldLog As String = Environment.GetEnvironmentVariable("NAV2017_SERVICES_LOG")
-    Private ReadOnly settings As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
+    Private ReadOnly settings As RegistryKey = Registry.LocalMachine.CreateSubKey(KeyPath)
 
     Public Sub New()
-        Directory.CreateDirectory(dir)
         File.WriteAllText(log, "")
         Environment.SetEnvironmentVariable("NAV2017_SERVICES_LOG", log)
         settings.SetValue("V1HOMEDIR", home)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-            f.Dispose()
-        Next
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         Environment.SetEnvironmentVariable("NAV2017_SERVICES_LOG", oldLog)
-        Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\JALVERIA Limited", False)
         Registry.LocalMachine.DeleteSubKeyTree("SYSTEM\ControlSet001\Services\DbCapturePDFFileWatcher", False)
         Registry.LocalMachine.DeleteSubKeyTree("SYSTEM\ControlSet001\Services\DbCaptureQueueManagement", False)
-        Directory.Delete(dir, True)
     End Sub
 
     <Fact>
@@ -73,8 +67,8 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub UpdateCopiesTheBrowsedFilesIntoTheInstallation()
-        settings.SetValue("DBARCHIVEDIR", Path.Combine(dir, "DbArchive"))
-        Dim update = Path.Combine(dir, "update")
+        settings.SetValue("DBARCHIVEDIR", Path.Combine(temp, "DbArchive"))
+        Dim update = Path.Combine(temp, "update")
         Directory.CreateDirectory(Path.Combine(update, "utils"))
         Directory.CreateDirectory(Path.Combine(update, "DbArchive", "defs"))
         File.WriteAllText(Path.Combine(update, "utils", "queue.bat"), "new utils")
@@ -91,7 +85,7 @@ Public Class UpdateTests
         Assert.Equal(update, f.updatefiles.Text)
         f.updatebutton.PerformClick()
         Assert.Equal("new utils", File.ReadAllText(Path.Combine(home, "utils", "queue.bat")))
-        Assert.Equal("new def", File.ReadAllText(Path.Combine(dir, "DbArchive", "defs", "V1.def")))
+        Assert.Equal("new def", File.ReadAllText(Path.Combine(temp, "DbArchive", "defs", "V1.def")))
         Assert.Equal("Operation complete.", f.ToolStripStatusLabel1.Text)
     End Sub
 
@@ -99,7 +93,7 @@ Public Class UpdateTests
     Public Sub PdfPickupApplyInstallsTheWatcherWithTheChosenValues()
         Dim d = ShowAdvanced("DbCapturePDFFileWatcher", "home=C:\V1Home" & vbLf & "cmd1-wait-time=10")
         File.WriteAllText(Path.Combine(home, "DbCapture", "defs", "PDF_Pickup.def"), "HOME=""C:\\V1Home""")
-        Dim ocr = Directory.CreateDirectory(Path.Combine(dir, "ocr")).FullName
+        Dim ocr = Directory.CreateDirectory(Path.Combine(temp, "ocr")).FullName
         d.FolderBrowserDialog1.SelectedPath = ocr
         Answer("OK")
         d.browseforpdffileimportfolder.PerformClick()
@@ -167,10 +161,10 @@ Public Class UpdateTests
     ' dbcapadvanced as the initial setup opens it, with the shipped service files in LOCALE: an installer
     ' that logs its command line, and the given ini template.
     Private Function ShowAdvanced(service As String, ini As String) As Global.NAV2017.dbcapadvanced
-        Dim media = Path.Combine(dir, "media", "DbCapture", "DbCaptureFileWatcher")
+        Dim media = Path.Combine(temp, "media", "DbCapture", "DbCaptureFileWatcher")
         Directory.CreateDirectory(media)
         Directory.CreateDirectory(Path.Combine(home, "DbCapture", "defs"))
-        settings.SetValue("LOCALE", Path.Combine(dir, "media"))
+        settings.SetValue("LOCALE", Path.Combine(temp, "media"))
         Dim exe = Path.Combine(media, service & ".exe")
         File.WriteAllText(exe, "#!/bin/sh" & vbLf & "echo ""$(basename ""$0"") $*"" >> ""$NAV2017_SERVICES_LOG""" & vbLf)
         Process.Start("chmod", "+x " & exe).WaitForExit()

@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using System.Data;
 using System.IO;
 using System.Linq;
@@ -351,14 +352,20 @@ namespace CreatePurchaseInvoice
         public static DataTable ToTable(this string[] ReadAllLines)
         {
             DataTable dt = new DataTable();
-            string[] values = new string[ReadAllLines.Length];
+            List<string> values = new List<string>();
 
             for (int i = 0; i < ReadAllLines.Length; i++)
             {
+                // A line without a colon goes on the value before it, which held a line break when it was written.
+                if (ReadAllLines[i].IndexOf(':') < 0)
+                {
+                    values[values.Count - 1] += Environment.NewLine + ReadAllLines[i];
+                    continue;
+                }
                 dt.Columns.Add(ReadAllLines[i].Substring(0, ReadAllLines[i].IndexOf(':')).Trim(), typeof(string));
-                values[i] = ReadAllLines[i].Substring(ReadAllLines[i].IndexOf(':') + 1);
+                values.Add(ReadAllLines[i].Substring(ReadAllLines[i].IndexOf(':') + 1));
             }
-            dt.Rows.Add(values);
+            dt.Rows.Add(values.ToArray());
             return dt;
         }
 

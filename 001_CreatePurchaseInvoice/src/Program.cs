@@ -85,8 +85,11 @@ namespace CreatePurchaseInvoice
                                     "Get Propery form CreatePurchaseInvoice class".ToLog();
                                     PropertyInfo propertyInfo = pi.GetType().GetProperty(ds.Tables[0].Columns[i].ColumnName);
                                     (String.Format("Set Value {0} to Propery {1}", ds.Tables[0].Rows[0][ds.Tables[0].Columns[i].ColumnName].ToString(), ds.Tables[0].Columns[i].ColumnName)).ToLog();
-                                    propertyInfo.SetValue(pi, Convert.ChangeType(ds.Tables[0].Rows[0][ds.Tables[0].Columns[i].ColumnName].ToString(), propertyInfo.PropertyType));
-                                    SetSpecified(pi, ds.Tables[0].Columns[i].ColumnName);
+                                    if (ds.Tables[0].Rows[0][ds.Tables[0].Columns[i].ColumnName].ToString() != "")
+                                    {
+                                        propertyInfo.SetValue(pi, ToPropertyType(ds.Tables[0].Rows[0][ds.Tables[0].Columns[i].ColumnName].ToString(), propertyInfo.PropertyType));
+                                        SetSpecified(pi, ds.Tables[0].Columns[i].ColumnName);
+                                    }
                                 }
                                 else
                                 {
@@ -155,7 +158,7 @@ namespace CreatePurchaseInvoice
                                                 if (ds.Tables[1].Rows[i][ds.Tables[1].Columns[j].ColumnName].ToString() != "")
                                                 {
                                                     (String.Format("Set Value {0} to Propery {1}", ds.Tables[1].Rows[i][ds.Tables[1].Columns[j].ColumnName].ToString(), ds.Tables[1].Columns[j].ColumnName)).ToLog();
-                                                    propertyInfo.SetValue(purchInvoiceLine[i], Convert.ChangeType(ds.Tables[1].Rows[i][ds.Tables[1].Columns[j].ColumnName].ToString(), propertyInfo.PropertyType));
+                                                    propertyInfo.SetValue(purchInvoiceLine[i], ToPropertyType(ds.Tables[1].Rows[i][ds.Tables[1].Columns[j].ColumnName].ToString(), propertyInfo.PropertyType));
                                                     SetSpecified(purchInvoiceLine[i], ds.Tables[1].Columns[j].ColumnName);
                                                 }
                                             }
@@ -191,6 +194,14 @@ namespace CreatePurchaseInvoice
             }
             "Application End".ToLog();
             "//////////////////////////////////////////////////////////////////////////////////////////////////".ToLog();
+        }
+
+        /// <summary>
+        /// Convert a field's text from the XML file to the type of its property; an enum takes the member's name.
+        /// </summary>
+        private static object ToPropertyType(string value, System.Type propertyType)
+        {
+            return propertyType.IsEnum ? Enum.Parse(propertyType, value) : Convert.ChangeType(value, propertyType);
         }
 
         /// <summary>

@@ -58,7 +58,7 @@ namespace getDocument
                     pinV_ws.UseDefaultCredentials = true;
                     "Set or Use Default Credential of Windows for Purchase Invoice Binding".ToLog();
 
-                    pinV_ws.Url = Properties.Settings.Default.getDocument_SystemService_Create_Purchase_Invoice_Service.Replace("ReplaceWithAPercentEncodedCompanyName", CompanyName);
+                    pinV_ws.Url = Properties.Settings.Default.getDocument_SystemService_Create_Purchase_Invoice_Service.Replace("ReplaceWithAPercentEncodedCompanyName", Uri.EscapeDataString(CompanyName));
 
                     Create_Purchase_Invoice pinv = new Create_Purchase_Invoice();
                     pinv = pinV_ws.Read(args[1]);
@@ -98,16 +98,16 @@ namespace getDocument
 
                         string.Format("Selecy Query: {0}", str).ToLog();
 
-                        SqlConnection conn = new SqlConnection(ConfigurationManager.ConnectionStrings["ConnectionString"].ToString());
+                        using SqlConnection conn = new SqlConnection(ConfigurationManager.ConnectionStrings["ConnectionString"].ToString());
                         "Initial Connection".ToLog();
 
                         conn.Open();
                         "Open Connection".ToLog();
-                        SqlCommand comm = new SqlCommand(str, conn);
+                        using SqlCommand comm = new SqlCommand(str, conn);
                         comm.Parameters.AddWithValue("@EntryNo", pinv.Incoming_Document_Entry_No);
                         "Initial Command and assign Select Query and connection".ToLog();
 
-                        SqlDataAdapter adapter = new SqlDataAdapter(comm);
+                        using SqlDataAdapter adapter = new SqlDataAdapter(comm);
                         "Initial Adapter".ToLog();
 
                         DataSet ds1 = new DataSet();

@@ -1,4 +1,5 @@
 using System;
+using System.Data;
 using System.Data.SqlClient;
 using System.IO;
 using System.IO.Compression;
@@ -74,6 +75,19 @@ namespace Integration.Tests
             string output = Run("002_getDocument", "getDocument.exe", "1", InvoiceWithEntry());
             Assert.Equal(new byte[] { 2 }, File.ReadAllBytes(Saved("inside.txt")));
             Assert.Equal("Acme Trading Ltd, Purchase Invoice, " + Path.GetFileName(Saved("inside.txt")) + " \r\n", output);
+        }
+
+        [Fact]
+        public void TableFileReadsBackAValueWithALineBreak()
+        {
+            DataTable table = new DataTable();
+            table.Columns.Add("Name");
+            table.Columns.Add("Note");
+            table.Rows.Add("scan", "first" + Environment.NewLine + "second");
+            string file = Path.Combine(Folder, "table.txt");
+            getDocument.Extensions.TableToFile(table, file);
+            DataTable read = getDocument.Extensions.ToTable(File.ReadAllLines(file));
+            Assert.Equal(new object[] { "scan", "first" + Environment.NewLine + "second" }, read.Rows[0].ItemArray);
         }
 
         [Fact]

@@ -125,7 +125,7 @@ Public Class companies
             Dim regKey3 As Microsoft.Win32.RegistryKey
             regKey3 = Registry.LocalMachine
             Dim config3 As RegistryKey = regKey3.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
-            Dim sqlpword As String = CType(config3.GetValue("SQLPWORD"), String)
+            Dim sqlpword As String = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(config3.GetValue("SQLPWORD"), Nothing, DataProtectionScope.CurrentUser))
 
             Dim company_name As String = "DbArchive"
             Dim connectionString2 As String = "Server=" + SQLSERVER + ";Database=" + company_name + ";uid=" + sqluname + ";pwd=" + sqlpword + ";"
@@ -152,7 +152,11 @@ Public Class companies
 
             End Using
         Catch ex As Exception
-
+            companyusers.Items.Clear()
+            MsgBox("ERROR: The users of this company could not be read from DbArchive, connectivity to the server has been changed or compromised." + vbCr, vbCritical Or vbOKOnly)
+            ToolStripStatusLabel1.Text = "Configuration needed."
+            UpdateButtonStates()
+            Exit Sub
         End Try
 
         ' This has to run after companyusers is filled, because the left list is built as the
@@ -253,7 +257,7 @@ Public Class companies
         Dim regKey5 As Microsoft.Win32.RegistryKey
         regKey5 = Registry.LocalMachine
         Dim config5 As RegistryKey = regKey5.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
-        Dim sqlpword As String = CType(config5.GetValue("SQLPWORD"), String)
+        Dim sqlpword As String = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(config5.GetValue("SQLPWORD"), Nothing, DataProtectionScope.CurrentUser))
 
         company_name = "DbArchive"
 
@@ -266,7 +270,13 @@ Public Class companies
         Thread.Sleep(1000)
 
         Dim Con1 As New SqlConnection(sqlString1)
-        Con1.Open()
+        Try
+            Con1.Open()
+        Catch ex As Exception
+            MsgBox("ERROR: Connection to the database has failed, the previous settings have been kept." + vbCr, vbCritical Or vbOKOnly)
+            Me.Enabled = True
+            Exit Sub
+        End Try
 
         Dim updateCommand As SqlCommand
         Dim trans As SqlTransaction
@@ -417,7 +427,7 @@ Public Class companies
             Dim regKey5 As Microsoft.Win32.RegistryKey
             regKey5 = Registry.LocalMachine
             Dim config5 As RegistryKey = regKey5.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
-            Dim sqlpword As String = CType(config5.GetValue("SQLPWORD"), String)
+            Dim sqlpword As String = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(config5.GetValue("SQLPWORD"), Nothing, DataProtectionScope.CurrentUser))
 
             Dim connectionString3 As String = "Server=" + sqlinstance + ";Database=" + dbname + ";uid=" + sqluname + ";pwd=" + sqlpword + ";"
             Using connection As New SqlClient.SqlConnection(connectionString3)

@@ -21,10 +21,10 @@ Public Class dbcapadvanced
     Private Sub dbcapadvanced_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim v1 As RegistryKey = Registry.LocalMachine
-        ' CreateSubKey under LocalMachine needs administrative rights. GetValue returns Nothing
-        ' when the value is absent, which leaves the folder as "\OCRIMPORT".
-        Dim k1 As RegistryKey = v1.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
-        Dim v1homedir As String = k1.GetValue("V1HOMEDIR")
+        ' The key is only read, so it is opened read-only. A missing key or value gives Nothing,
+        ' which leaves the folder as "\OCRIMPORT".
+        Dim k1 As RegistryKey = v1.OpenSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
+        Dim v1homedir As String = k1?.GetValue("V1HOMEDIR")
 
         ' For example, a V1HOMEDIR of D:\V1Home gives D:\V1Home\OCRIMPORT.
         Me.importfolder.Text = v1homedir + "\OCRIMPORT"
@@ -87,14 +87,21 @@ Public Class dbcapadvanced
                 My.Computer.FileSystem.CreateDirectory(v1homedir + "\DbCapture\DbCaptureFileWatcher")
             End If
 
-            ' The running service executable must be stopped before it is overwritten. Shell
-            ' returns without waiting for net stop, so the sleep is what gives the stop time to
-            ' finish.
-            Shell("net stop DbCapturePDFFileWatcher", 0)
+            ' The running service executable must be stopped before it is overwritten, so Shell
+            ' waits for net stop to finish.
+            Shell("net stop DbCapturePDFFileWatcher", 0, True)
             Threading.Thread.Sleep(3000)
 
-            My.Computer.FileSystem.CopyFile(locale + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.exe", v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.exe", True)
-            My.Computer.FileSystem.CopyFile(locale + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini", v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini", True)
+            Try
+                My.Computer.FileSystem.CopyFile(locale + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.exe", v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.exe", True)
+                My.Computer.FileSystem.CopyFile(locale + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini", v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini", True)
+            Catch ex As Exception
+                MsgBox("ERROR: " & ex.Message & vbCr, vbCritical)
+                Me.Enabled = True
+                Me.pia_configgb.Enabled = True
+                Me.pdfpollingapplybutton.Enabled = True
+                Exit Sub
+            End Try
 
             Try
                 Dim iniFile As String = v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini"
@@ -102,6 +109,7 @@ Public Class dbcapadvanced
                 ' the "C:\V1Home" placeholder and the literal "cmd1-wait-time=10" are always there
                 ' to replace. If the template's text differs, the interval is silently left
                 ' unchanged.
+                System.IO.File.WriteAllText(iniFile, System.IO.File.ReadAllText(iniFile).Replace("C:\V1Home\OCRIMPORT", importfolder.Text))
                 System.IO.File.WriteAllText(iniFile, System.IO.File.ReadAllText(iniFile).Replace("C:\V1Home", v1homedir))
                 System.IO.File.WriteAllText(iniFile, System.IO.File.ReadAllText(iniFile).Replace("cmd1-wait-time=10", "cmd1-wait-time=" + pdfseconds.Text + ""))
             Catch ex As Exception
@@ -116,21 +124,22 @@ Public Class dbcapadvanced
                 Dim defPickupFile As String = v1homedir + "\DbCapture\defs\PDF_Pickup.def"
                 ' Def files store paths with doubled backslashes, so the home dir is escaped the
                 ' same way. For example, D:\V1Home is written as D:\\V1Home.
+                System.IO.File.WriteAllText(defPickupFile, System.IO.File.ReadAllText(defPickupFile).Replace("C:\\V1Home\\OCRIMPORT", importfolder.Text.Replace("\", "\\")))
                 System.IO.File.WriteAllText(defPickupFile, System.IO.File.ReadAllText(defPickupFile).Replace("C:\\V1Home", v1homedir.Replace("\", "\\")))
             Catch ex As Exception
             End Try
-            ' Shell does not wait here either, so the following sleep lets the install create the
+            ' Shell does not wait for the install, so the following sleep lets it create the
             ' service key before its description is written.
-            Shell(v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.exe -install ""DbCapture: PDF Pickup"" " + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini", 2)
+            Shell("""" + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.exe"" -install ""DbCapture: PDF Pickup"" """ + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini""", 2)
             Threading.Thread.Sleep(2000)
 
             Dim regService As RegistryKey = Registry.LocalMachine
             ' CreateSubKey opens the key if it exists and creates it otherwise. The description
             ' set here is the text the Services console shows.
-            Dim regSubKeyService As RegistryKey = regService.CreateSubKey("SYSTEM\ControlSet001\Services\DbCapturePDFFileWatcher")
+            Dim regSubKeyService As RegistryKey = regService.CreateSubKey("SYSTEM\CurrentControlSet\Services\DbCapturePDFFileWatcher")
 
-            ' The chosen folder is used only in this description and the messages. The ini and def
-            ' paths all come from V1HOMEDIR.
+            ' The chosen folder replaces the template's C:\V1Home\OCRIMPORT in the ini and def above,
+            ' and is named in this description and the messages.
             regSubKeyService.SetValue("description", "Periodically polls the " + importfolder.Text + " directory and its sub-directories for PDF files. When found, they are processed and added to the DbCapture system.")
 
             Me.Enabled = True
@@ -171,11 +180,18 @@ Public Class dbcapadvanced
                 My.Computer.FileSystem.CreateDirectory(v1homedir + "\DbCapture\DbCaptureFileWatcher")
             End If
 
-            Shell("net stop DbCaptureQueueManagement", 0)
+            Shell("net stop DbCaptureQueueManagement", 0, True)
             Threading.Thread.Sleep(3000)
 
-            My.Computer.FileSystem.CopyFile(locale + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.exe", v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.exe", True)
-            My.Computer.FileSystem.CopyFile(locale + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini", v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini", True)
+            Try
+                My.Computer.FileSystem.CopyFile(locale + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.exe", v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.exe", True)
+                My.Computer.FileSystem.CopyFile(locale + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini", v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini", True)
+            Catch ex As Exception
+                MsgBox("ERROR: " & ex.Message & vbCr, vbCritical)
+                Me.Enabled = True
+                Me.autoexportapply.Enabled = True
+                Exit Sub
+            End Try
 
             Try
                 Dim iniFile As String = v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini"
@@ -207,10 +223,10 @@ Public Class dbcapadvanced
             Me.Update()
             Threading.Thread.Sleep(2000)
 
-            Shell(v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.exe -install ""DbCapture: Queue Management"" " + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini", 2)
+            Shell("""" + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.exe"" -install ""DbCapture: Queue Management"" """ + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini""", 2)
             Threading.Thread.Sleep(2000)
             Dim regService As RegistryKey = Registry.LocalMachine
-            Dim regSubKeyService As RegistryKey = regService.CreateSubKey("SYSTEM\ControlSet001\Services\DbCaptureQueueManagement")
+            Dim regSubKeyService As RegistryKey = regService.CreateSubKey("SYSTEM\CurrentControlSet\Services\DbCaptureQueueManagement")
             regSubKeyService.SetValue("description", "Periodically polls the DbCapture queue checking for documents to be moved, purged or accepted automatically.")
 
             Me.Enabled = True

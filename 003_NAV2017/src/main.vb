@@ -179,6 +179,7 @@ Public Class main
             sqlservercheck.Focus()
             sqlservercheck.Select()
 
+            Try
             Dim archivedatabase As String
             Dim archivedir As String
             Dim authorisedir As String
@@ -234,6 +235,9 @@ Public Class main
 
             ToolStripStatusLabel2.Text = "Please click List to find your SQL Server"
             Me.Update()
+            Catch ex As Exception
+                MsgBox("ERROR: " & currentsettingstb.Text & " is not a valid file, please try again." & vbCr, vbCritical)
+            End Try
 
         Else
             MsgBox("ERROR: " & currentsettingstb.Text & " is not a valid file, please try again." & vbCr, vbCritical)
@@ -307,7 +311,7 @@ Public Class main
             regsoftware.SetValue("SQLUNAME", sql_sql_user.Text)
             regKey = Microsoft.Win32.Registry.LocalMachine
             regsoftware = regKey.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
-            regsoftware.SetValue("SQLPWORD", sql_sql_pass.Text)
+            regsoftware.SetValue("SQLPWORD", ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(sql_sql_pass.Text), Nothing, DataProtectionScope.CurrentUser))
             'Now we've tested the connection works, we can poll the server for databases and list them.
             'System databases are skipped to remove the clutter.
 
@@ -316,6 +320,7 @@ Public Class main
 
                 Dim command As New SqlClient.SqlCommand("SELECT [name] FROM master.dbo.sysdatabases WHERE dbid > 4", connection)
                 Dim reader As SqlClient.SqlDataReader = command.ExecuteReader()
+                navdb.Items.Clear()
                 While reader.Read()
 
                     navdb.Items.Add(reader("name"))
@@ -325,7 +330,7 @@ Public Class main
             navdb.Focus()
             navdb.Select()
             navdb.DroppedDown = True
-            navdb.SelectedIndex = 0
+            If navdb.Items.Count > 0 Then navdb.SelectedIndex = 0
 
         Catch ex As Exception
             crossfail.BringToFront()
@@ -462,7 +467,7 @@ Public Class main
                 File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("Demo Database NAV (10-0)", navdb.Text.Replace("\", "\\")))
                 File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("C:\\PROGRA~1\\MICROS~1\\110\\Tools\\Binn\\SQLCMD.EXE", sqlcmdlocationtb.Text.Replace("\", "\\")))
                 File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("NAV2017DEV", System.Environment.MachineName))
-                File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("sa", sql_sql_user.Text))
+                File.WriteAllText(CurrentDef, System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(CurrentDef), "\bsa\b", Function(m) sql_sql_user.Text))
                 File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("Passw0rd", sql_sql_pass.Text))
 
             Next
@@ -485,11 +490,14 @@ Public Class main
             Try
                 Dim startInfoEDMPrint = New ProcessStartInfo()
                 startInfoEDMPrint.FileName = v1dir.Text & "\Process\EDMPrintManagement\EDMPrintManagement.exe"
-                startInfoEDMPrint.Arguments = " -name EDMPrintManagement -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\BCPRINTING directory and any files created by clicking the 'Print Barcode' button on any supported Dyncamics NAV Page are then printed to the designated printer as specified in the BCPRINTER.ini file." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Print Management" & Chr(34) & " " & v1dir.Text & "\Process\EDMPrintManagement\EDMPrintManagement.ini"
+                startInfoEDMPrint.Arguments = " -name EDMPrintManagement -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\BCPRINTING directory and any files created by clicking the 'Print Barcode' button on any supported Dyncamics NAV Page are then printed to the designated printer as specified in the BCPRINTER.ini file." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Print Management" & Chr(34) & " " & Chr(34) & v1dir.Text & "\Process\EDMPrintManagement\EDMPrintManagement.ini" & Chr(34)
                 startInfoEDMPrint.WindowStyle = ProcessWindowStyle.Hidden
 
                 Process.Start(startInfoEDMPrint)
             Catch ex As Exception
+                MsgBox("ERROR: " & ex.Message & vbCr, vbCritical)
+                applybutton.Enabled = True
+                Exit Sub
             End Try
 
             For Each editdirectory As String In Directory.GetFiles(v1dir.Text & "\Process\EDMPrintManagement", "*.ini")
@@ -516,10 +524,13 @@ Public Class main
             Try
                 Dim startInfoEDMOutBound = New ProcessStartInfo()
                 startInfoEDMOutBound.FileName = v1dir.Text & "\Process\EDMOutBoundManagement\EDMOutBoundManagement.exe"
-                startInfoEDMOutBound.Arguments = " -name EDMOutBoundManagement -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\OUTBOUND directory and any PDF files tagged for email delivery." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Outbound Management" & Chr(34) & " " & v1dir.Text & "\Process\EDMOutBoundManagement\EDMOutBoundManagement.ini"
+                startInfoEDMOutBound.Arguments = " -name EDMOutBoundManagement -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\OUTBOUND directory and any PDF files tagged for email delivery." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Outbound Management" & Chr(34) & " " & Chr(34) & v1dir.Text & "\Process\EDMOutBoundManagement\EDMOutBoundManagement.ini" & Chr(34)
                 startInfoEDMOutBound.WindowStyle = ProcessWindowStyle.Hidden
                 Process.Start(startInfoEDMOutBound)
             Catch ex As Exception
+                MsgBox("ERROR: " & ex.Message & vbCr, vbCritical)
+                applybutton.Enabled = True
+                Exit Sub
             End Try
 
             'Find all files in \process\EDMOutBoundManagement\ ending in *.ini and rename them in v1home
@@ -543,11 +554,14 @@ Public Class main
 
                 Dim startInfoEDMImport = New ProcessStartInfo()
                 startInfoEDMImport.FileName = v1dir.Text & "\Process\EDMImport\EDMImport.exe"
-                startInfoEDMImport.Arguments = " -name EDMImport -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\EDMIMPORT directory (accessible to clients via a share) and any images copied into the automatically created sub-directories is archived against the Transaction / Vendor / Customer." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Import Service" & Chr(34) & " " & v1dir.Text & "\Process\EDMImport\EDMImport.ini"
+                startInfoEDMImport.Arguments = " -name EDMImport -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\EDMIMPORT directory (accessible to clients via a share) and any images copied into the automatically created sub-directories is archived against the Transaction / Vendor / Customer." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Import Service" & Chr(34) & " " & Chr(34) & v1dir.Text & "\Process\EDMImport\EDMImport.ini" & Chr(34)
                 startInfoEDMImport.WindowStyle = ProcessWindowStyle.Hidden
                 Process.Start(startInfoEDMImport)
 
             Catch ex As Exception
+                MsgBox("ERROR: " & ex.Message & vbCr, vbCritical)
+                applybutton.Enabled = True
+                Exit Sub
             End Try
 
             For Each editdirectory As String In Directory.GetFiles(v1dir.Text & "\Process\EDMImport", "*.ini")
@@ -570,11 +584,14 @@ Public Class main
             Try
                 Dim startInfoEDMNativeAttachmentsArchive = New ProcessStartInfo()
                 startInfoEDMNativeAttachmentsArchive.FileName = v1dir.Text & "\Process\NativeAttachments\NativeAttachments.exe"
-                startInfoEDMNativeAttachmentsArchive.Arguments = " -name EDMNativeAttachments -desc " & Chr(34) & "This service periodically polls the Dynamics NAV database for native attachments to the supported transactions and when found, archives them automatically in DbArchive" & Chr(34) & " -install " & Chr(34) & "DbArchive: Native Document Archiving" & Chr(34) & " " & v1dir.Text & "\Process\NativeAttachments\NativeAttachments.ini"
+                startInfoEDMNativeAttachmentsArchive.Arguments = " -name EDMNativeAttachments -desc " & Chr(34) & "This service periodically polls the Dynamics NAV database for native attachments to the supported transactions and when found, archives them automatically in DbArchive" & Chr(34) & " -install " & Chr(34) & "DbArchive: Native Document Archiving" & Chr(34) & " " & Chr(34) & v1dir.Text & "\Process\NativeAttachments\NativeAttachments.ini" & Chr(34)
                 startInfoEDMNativeAttachmentsArchive.WindowStyle = ProcessWindowStyle.Hidden
                 Process.Start(startInfoEDMNativeAttachmentsArchive)
 
             Catch ex As Exception
+                MsgBox("ERROR: " & ex.Message & vbCr, vbCritical)
+                applybutton.Enabled = True
+                Exit Sub
             End Try
             Try
                 Shell("sc config EDMNativeAttachments start= delayed-auto", AppWinStyle.Hide)
@@ -621,7 +638,7 @@ Public Class main
                         File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("Demo Database NAV (10-0)", navdb.Text.Replace("\", "\\")))
                         File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("C:\\PROGRA~1\\MICROS~1\\110\\Tools\\Binn\\SQLCMD.EXE", sqlcmdlocationtb.Text.Replace("\", "\\")))
                         File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("LIVE_DBA_SERVER,,""NAV2017DEV""", "LIVE_DBA_SERVER,," & Chr(34) & System.Environment.MachineName & Chr(34)))
-                        File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("sa", sql_sql_user.Text))
+                        File.WriteAllText(CurrentDef, System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(CurrentDef), "\bsa\b", Function(m) sql_sql_user.Text))
                         File.WriteAllText(CurrentDef, File.ReadAllText(CurrentDef).Replace("Passw0rd", sql_sql_pass.Text))
 
                     Next
@@ -631,7 +648,7 @@ Public Class main
                 'Now instantiate the application process to run as DbCapComms.exe
                 Dim sourcepath As String = dbcapturedir.Text & "\DbCapture Communications Server\DbCapComms.exe"
                 Dim destinationpath As String = dbcapturedir.text & "\DbCapture Communications Server\DbCapCommsNAV.exe"
-                My.Computer.FileSystem.CopyFile(sourcepath, destinationpath)
+                My.Computer.FileSystem.CopyFile(sourcepath, destinationpath, True)
 
                 Try
                     Dim startInfoDbCapComms = New ProcessStartInfo()

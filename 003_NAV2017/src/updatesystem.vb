@@ -49,11 +49,11 @@ Public Class updatesystem
         Dim RegKey As RegistryKey
         Dim subkey As RegistryKey
         RegKey = Registry.LocalMachine
-        ' CreateSubKey opens the key writable and creates it if absent, so this needs write access
-        ' to HKLM. If DBCAPINSTALLED is missing, the comparison below fails and the capture option
-        ' stays disabled.
-        subkey = RegKey.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
-        regvalter = CStr(subkey.GetValue("DBCAPINSTALLED"))
+        ' The key is only read, so it is opened read-only. If it or DBCAPINSTALLED is missing, the
+        ' comparison below fails and the capture option stays disabled.
+        subkey = RegKey.OpenSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
+        regvalter = CStr(subkey?.GetValue("DBCAPINSTALLED"))
+        subkey?.Close()
 
         If regvalter = "1" Then
             PictureBox2.Enabled = True

@@ -12,9 +12,10 @@ Public Class CompaniesTests
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(temp, "DbLogin"))
         Users("zoe", "guest", "bob", "default_user", "amy")
-        For Each v In {"SQLINSTANCE=localhost", "DATABASE=" & nav, "SQLUNAME=sa", "SQLPWORD=Stand1n!", "V1HOMEDIR=" & temp}
+        For Each v In {"SQLINSTANCE=localhost", "DATABASE=" & nav, "SQLUNAME=sa", "V1HOMEDIR=" & temp}
             key.SetValue(v.Split("="c)(0), v.Split("="c)(1))
         Next
+        key.SetValue("SQLPWORD", ProtectedData.Protect(Text.Encoding.UTF8.GetBytes("Stand1n!"), Nothing, DataProtectionScope.CurrentUser))
         Sql(nav, "DROP TABLE IF EXISTS [dbo].[Company]; CREATE TABLE [dbo].[Company] ([Name] nvarchar(30) NOT NULL); INSERT INTO [dbo].[Company] ([Name]) VALUES ('Alpha'), ('Beta')")
         Sql("DbArchive", "DROP TABLE IF EXISTS dbo.DBA__FILTER_MAP; CREATE TABLE dbo.DBA__FILTER_MAP (UNAME nvarchar(50), KEYVALUE nvarchar(30)); " &
             "INSERT INTO dbo.DBA__FILTER_MAP (UNAME, KEYVALUE) VALUES ('zoe', 'Beta')")
@@ -138,6 +139,21 @@ Public Class CompaniesTests
         f.savechanges.PerformClick()
         Assert.Contains("Committing the data to the database has failed", String.Join("|", seen))
         Assert.Equal({"zoe@Beta"}, Mapping())
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableMappingIsReportedAndTheFormStaysUsable()
+        Global.NAV2017.My.Forms.companies.Show()
+        Dim f = Loaded()
+        Sql("DbArchive", "DROP TABLE dbo.DBA__FILTER_MAP")
+        Dim seen = Answer("OK", "OK")
+        SelectCompany(f, "Beta")
+        Assert.Empty(Items(f.dbloginusers))
+        Assert.Equal("Configuration needed.", f.ToolStripStatusLabel1.Text)
+        key.SetValue("SQLINSTANCE", "localhost,1")
+        f.savechanges.PerformClick()
+        Assert.True(f.Enabled)
+        Assert.Equal(2, seen.Where(Function(m) m.StartsWith("ERROR")).Count())
     End Sub
 
     <Fact>

@@ -88,7 +88,9 @@ Public Class MainTests
         Dim f = TestLogin("Stand1n!")
         Assert.True(f.ticksuccess.Visible And f.navdbgb.Enabled)
         Assert.Contains("MainTestsNav", f.navdb.Items.Cast(Of String)())
-        Assert.Equal({"localhost", "sa", "Stand1n!"}, {Stored("SQLINSTANCE"), Stored("SQLUNAME"), Stored("SQLPWORD")})
+        Assert.Equal({"localhost", "sa"}, {Stored("SQLINSTANCE"), Stored("SQLUNAME")})
+        Dim password = Registry.LocalMachine.OpenSubKey(KeyPath).GetValue("SQLPWORD")
+        Assert.Equal("Stand1n!", Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(password, Nothing, DataProtectionScope.CurrentUser)))
     End Sub
 
     <Fact>
@@ -135,64 +137,88 @@ Public Class MainTests
         File.WriteAllText(p, text)
     End Sub
 
-    <Fact>
-    Public Sub ApplyInstallsFromMediaThenNextGoesToDbCapture()
-        Dim media = Path.Combine(temp, "media"), home = Path.Combine(temp, "V1Home"), log = Path.Combine(temp, "services.log")
-        Dim record = "#!/bin/sh" & vbLf & "echo ""$(basename ""$0"") $*"" >> ""$NAV2017_SERVICES_LOG""" & vbLf
-        Dim def = "C:\\V1Home NAV2017DEV\\NAVDEMO Demo Database NAV (10-0) C:\\PROGRA~1\\MICROS~1\\110\\Tools\\Binn\\SQLCMD.EXE LIVE_DBA_SERVER,,""NAV2017DEV"" Passw0rd"
-        Dim services = {"EDMPrintManagement", "EDMOutBoundManagement", "EDMImport", "NativeAttachments"}
-        For Each s In services
-            Make(media, $"Process/{s}/{s}.exe", record)
-            Make(media, $"Process/{s}/{s}.ini", "C:\V1Home\x")
+    ' Install media in temp: every installer and script logs its command line and its number of arguments.
+    Private Function Media(ParamArray services As String()) As String
+        Dim root = Path.Combine(temp, "media")
+        Dim record = "#!/bin/sh" & vbLf & "echo ""$(basename ""$0"") $* ($#)"" >> ""$NAV2017_SERVICES_LOG""" & vbLf
+        Dim def = "C:\\V1Home NAV2017DEV\\NAVDEMO Demo Database NAV (10-0) C:\\PROGRA~1\\MICROS~1\\110\\Tools\\Binn\\SQLCMD.EXE LIVE_DBA_SERVER,,""NAV2017DEV"" LIVE_DBA_USER,,""sa"" usage Passw0rd"
+        For Each s In {"EDMPrintManagement", "EDMOutBoundManagement", "EDMImport", "NativeAttachments"}
+            If services.Contains(s) Then Make(root, $"Process/{s}/{s}.exe", record)
+            Make(root, $"Process/{s}/{s}.ini", "C:\V1Home\x")
         Next
-        Make(media, "DbLogin/userlist.xml", "<users/>")
-        Make(media, "utils/run.bat", "cd C:\V1Home")
-        Make(media, "Styling/REBRAND.bat", record.Replace("$*", "[V1INSTALL] [V1PATH]"))
-        Make(media, "DbArchive/a.def", def)
-        Make(media, "DbCapture/defs/c.def", def)
-        Make(media, "DbCapture/Upload/web.config", "172.26.49.225")
-        Make(media, "DbCapture/DbCapture Communications Server/DbCapComms.exe", record)
-        Process.Start("chmod", "-R 755 " & media).WaitForExit()
-        Directory.CreateDirectory(home & "/DbCapture")
-        Dim f = Global.NAV2017.My.Forms.main
+        Make(root, "DbLogin/userlist.xml", "<users/>")
+        Make(root, "utils/run.bat", "cd C:\V1Home")
+        Make(root, "Styling/REBRAND.bat", record.Replace("$*", "[V1INSTALL] [V1PATH]"))
+        Make(root, "DbArchive/a.def", def)
+        Make(root, "DbCapture/defs/c.def", def)
+        Make(root, "DbCapture/Upload/web.config", "172.26.49.225")
+        Make(root, "DbCapture/DbCapture Communications Server/DbCapComms.exe", record)
+        Process.Start("chmod", "-R 755 " & root).WaitForExit()
+        Return root
+    End Function
+
+    ' Fills the main form as the earlier steps leave it and applies from the media folder; returns the messages.
+    Private Function Apply(f As Global.NAV2017.main, root As String, home As String) As String
         f.Show()
         f.v1dir.Text = home
         f.dblogindir.Text = home & "/DbLogin"
         f.dbarchivedir.Text = home & "/DbArchive"
         f.dbcapturedir.Text = home & "/DbCapture"
         f.sql_instance_name.Text = "localhost"
-        f.sql_sql_user.Text = "sa"
+        f.sql_sql_user.Text = "dbuser"
         f.sql_sql_pass.Text = "pw"
         f.navdb.Items.Add("NAVDB")
         f.navdb.SelectedIndex = 0
         f.sqlcmdlocationtb.Text = "/opt/SQLCMD"
         f.applybutton.Enabled = True
         Dim before = {Environment.CurrentDirectory, Environment.GetEnvironmentVariable("NAV2017_SERVICES_LOG")}
-        Environment.CurrentDirectory = media
-        Environment.SetEnvironmentVariable("NAV2017_SERVICES_LOG", log)
+        Environment.CurrentDirectory = root
+        Environment.SetEnvironmentVariable("NAV2017_SERVICES_LOG", Path.Combine(temp, "services.log"))
         Try
             Dim seen = Answer("Yes", "OK")
             f.applybutton.PerformClick()
-            Assert.Contains("completed successfully", String.Join("|", seen))
+            Return String.Join("|", seen)
         Finally
             Environment.CurrentDirectory = before(0)
             Environment.SetEnvironmentVariable("NAV2017_SERVICES_LOG", before(1))
         End Try
-        Dim expected = $"{home} localhost NAVDB /opt/SQLCMD LIVE_DBA_SERVER,,""{Environment.MachineName}"" pw"
+    End Function
+
+    <Fact>
+    Public Sub ApplyInstallsFromMediaThenNextGoesToDbCapture()
+        Dim services = {"EDMPrintManagement", "EDMOutBoundManagement", "EDMImport", "NativeAttachments"}
+        Dim root = Media(services), home = Path.Combine(temp, "V1 Home")
+        ' A queue updater left behind by an earlier run.
+        Make(home, "DbCapture/DbCapture Communications Server/DbCapCommsNAV.exe", "")
+        Dim f = Global.NAV2017.My.Forms.main
+        Assert.Contains("completed successfully", Apply(f, root, home))
+        Dim expected = $"{home} localhost NAVDB /opt/SQLCMD LIVE_DBA_SERVER,,""{Environment.MachineName}"" LIVE_DBA_USER,,""dbuser"" usage pw"
         Assert.Equal({expected, expected}, {File.ReadAllText(home & "/DbArchive/a.def"), File.ReadAllText(home & "/DbCapture/defs/c.def")})
         Assert.Equal({Environment.MachineName, "cd " & home, home & "\x"}, {File.ReadAllText(home & "/DbCapture/Upload/web.config"), File.ReadAllText(home & "/utils/run.bat"), File.ReadAllText(home & "/Process/EDMImport/EDMImport.ini")})
         Assert.True(File.Exists(home & "/DbLogin/userlist.xml"))
-        Dim ran = File.ReadAllText(log)
-        Assert.Contains($"REBRAND.bat {media} {home}", ran)
+        Dim ran = File.ReadAllText(Path.Combine(temp, "services.log"))
+        Assert.Contains($"REBRAND.bat {root} {home}", ran)
         Assert.Contains("DbCapCommsNAV.exe -debug 31499@any -queueupdate", ran)
         For Each s In {"EDMPrintManagement", "EDMOutBoundManagement", "EDMImport", "EDMNativeAttachments"}
             Assert.Contains($"-name {s} -desc", ran)
             Assert.Contains($"sc config {s} start= delayed-auto", ran)
         Next
-        Assert.Equal({"1", media, "1"}, {Stored("INTEGRATE"), Stored("LOCALE"), Stored("DBCAPINSTALLED")})
+        For Each s In services
+            Assert.Contains($"{home}\Process\{s}\{s}.ini (7)", ran)
+        Next
+        Assert.Equal({"1", root, "1"}, {Stored("INTEGRATE"), Stored("LOCALE"), Stored("DBCAPINSTALLED")})
         Assert.True(f.nextbutton.Enabled)
         f.nextbutton.PerformClick()
         Assert.True(Global.NAV2017.My.Forms.dbcapadvanced.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ApplyStopsWhenAServiceCannotBeInstalled()
+        Dim f = Global.NAV2017.My.Forms.main
+        Dim seen = Apply(f, Media("EDMPrintManagement"), Path.Combine(temp, "V1Home"))
+        Assert.Contains("|ERROR", seen)
+        Assert.DoesNotContain("completed successfully", seen)
+        Assert.True(f.applybutton.Enabled And Not f.nextbutton.Enabled)
     End Sub
 
     <Fact>

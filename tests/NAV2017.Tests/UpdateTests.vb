@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 Public Class UpdateTests
     Inherits WizardTest
 
-    Private ReadOnly home As String = Path.Combine(temp, "home")
+    Private ReadOnly home As String = Path.Combine(temp, "V1 home")
     Private ReadOnly log As String = Path.Combine(temp, "services.log")
     Private ReadOnly oldLog As String = Environment.GetEnvironmentVariable("NAV2017_SERVICES_LOG")
     Private ReadOnly settings As RegistryKey = Registry.LocalMachine.CreateSubKey(KeyPath)
@@ -20,8 +20,8 @@ Public Class UpdateTests
     Public Overrides Sub Dispose()
         MyBase.Dispose()
         Environment.SetEnvironmentVariable("NAV2017_SERVICES_LOG", oldLog)
-        Registry.LocalMachine.DeleteSubKeyTree("SYSTEM\ControlSet001\Services\DbCapturePDFFileWatcher", False)
-        Registry.LocalMachine.DeleteSubKeyTree("SYSTEM\ControlSet001\Services\DbCaptureQueueManagement", False)
+        Registry.LocalMachine.DeleteSubKeyTree("SYSTEM\CurrentControlSet\Services\DbCapturePDFFileWatcher", False)
+        Registry.LocalMachine.DeleteSubKeyTree("SYSTEM\CurrentControlSet\Services\DbCaptureQueueManagement", False)
     End Sub
 
     <Fact>
@@ -91,8 +91,8 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub PdfPickupApplyInstallsTheWatcherWithTheChosenValues()
-        Dim d = ShowAdvanced("DbCapturePDFFileWatcher", "home=C:\V1Home" & vbLf & "cmd1-wait-time=10")
-        File.WriteAllText(Path.Combine(home, "DbCapture", "defs", "PDF_Pickup.def"), "HOME=""C:\\V1Home""")
+        Dim d = ShowAdvanced("DbCapturePDFFileWatcher", "home=C:\V1Home" & vbLf & "poll=C:\V1Home\OCRIMPORT" & vbLf & "cmd1-wait-time=10")
+        File.WriteAllText(Path.Combine(home, "DbCapture", "defs", "PDF_Pickup.def"), "HOME=""C:\\V1Home"" POLL=""C:\\V1Home\\OCRIMPORT""")
         Dim ocr = Directory.CreateDirectory(Path.Combine(temp, "ocr")).FullName
         d.FolderBrowserDialog1.SelectedPath = ocr
         Answer("OK")
@@ -103,14 +103,14 @@ Public Class UpdateTests
 
         Answer("Yes")
         d.pdfpollingapplybutton.PerformClick()
-        Assert.Equal("home=" & home & vbLf & "cmd1-wait-time=90", File.ReadAllText(Watcher("DbCapturePDFFileWatcher.ini")))
-        Assert.Equal("HOME=""" & home & """", File.ReadAllText(Path.Combine(home, "DbCapture", "defs", "PDF_Pickup.def")))
-        Assert.Contains(ocr, Registry.LocalMachine.OpenSubKey("SYSTEM\ControlSet001\Services\DbCapturePDFFileWatcher").GetValue("description"))
+        Assert.Equal("home=" & home & vbLf & "poll=" & ocr & vbLf & "cmd1-wait-time=90", File.ReadAllText(Watcher("DbCapturePDFFileWatcher.ini")))
+        Assert.Equal("HOME=""" & home & """ POLL=""" & ocr & """", File.ReadAllText(Path.Combine(home, "DbCapture", "defs", "PDF_Pickup.def")))
+        Assert.Contains(ocr, Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\DbCapturePDFFileWatcher").GetValue("description"))
         d.procexp.PerformClick()
         Pump(1000)
         Dim lines = File.ReadAllText(log)
         Assert.Contains("net stop DbCapturePDFFileWatcher", lines)
-        Assert.Contains("DbCapturePDFFileWatcher.exe -install DbCapture: PDF Pickup " & home, lines)
+        Assert.Contains("DbCapturePDFFileWatcher.exe -install DbCapture: PDF Pickup " & home & "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini (3)", lines)
         Assert.Contains("services.msc", lines)
         Assert.Equal("Operation completed successfully.", d.ToolStripStatusLabel2.Text)
         d.pdfpollingsclose.PerformClick()
@@ -134,11 +134,23 @@ Public Class UpdateTests
         Assert.Equal("home=" & home & vbLf & "cmd1-wait-time=15" & vbLf & "cmd2-wait-time=30", File.ReadAllText(Watcher("DbCaptureQueueManagement.ini")))
         Assert.Equal("HOME=""" & home & """ PURGE=-12d", File.ReadAllText(Path.Combine(defs, "DbCaptureNAV_QueueManagement.def")))
         Assert.Equal("HOME=""D:\\Other""", File.ReadAllText(Path.Combine(defs, "DbCaptureNAV_AUTOACCEPTOK.def")))
-        Assert.Contains("DbCapture queue", Registry.LocalMachine.OpenSubKey("SYSTEM\ControlSet001\Services\DbCaptureQueueManagement").GetValue("description"))
+        Assert.Contains("DbCapture queue", Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\DbCaptureQueueManagement").GetValue("description"))
         Dim lines = File.ReadAllText(log)
         Assert.Contains("net stop DbCaptureQueueManagement", lines)
-        Assert.Contains("DbCaptureQueueManagement.exe -install DbCapture: Queue Management " & home, lines)
+        Assert.Contains("DbCaptureQueueManagement.exe -install DbCapture: Queue Management " & home & "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini (3)", lines)
         Assert.False(d.queuemanagement.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub ApplyWithoutTheShippedFilesSaysSoAndCanBeTriedAgain()
+        Dim d = ShowAdvanced("DbCaptureQueueManagement", "")
+        settings.DeleteValue("LOCALE")
+        Dim seen = Answer("Yes", "OK", "Yes", "OK")
+        d.pdfpollingapplybutton.PerformClick()
+        Assert.True(d.Enabled And d.pdfpollingapplybutton.Enabled)
+        d.autoexportapply.PerformClick()
+        Assert.True(d.Enabled And d.autoexportapply.Enabled)
+        Assert.Equal(2, seen.Where(Function(m) m.StartsWith("ERROR")).Count())
     End Sub
 
     <Fact>
@@ -147,7 +159,7 @@ Public Class UpdateTests
         Answer("No")
         d.pdfpollingapplybutton.PerformClick()
         Assert.False(Directory.Exists(Path.Combine(home, "DbCapture", "DbCaptureFileWatcher")))
-        Assert.Null(Registry.LocalMachine.OpenSubKey("SYSTEM\ControlSet001\Services\DbCapturePDFFileWatcher"))
+        Assert.Null(Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\DbCapturePDFFileWatcher"))
         Assert.Equal("", File.ReadAllText(log))
 
         ' Next goes on to company access (its SQL Server error answered).
@@ -166,8 +178,8 @@ Public Class UpdateTests
         Directory.CreateDirectory(Path.Combine(home, "DbCapture", "defs"))
         settings.SetValue("LOCALE", Path.Combine(temp, "media"))
         Dim exe = Path.Combine(media, service & ".exe")
-        File.WriteAllText(exe, "#!/bin/sh" & vbLf & "echo ""$(basename ""$0"") $*"" >> ""$NAV2017_SERVICES_LOG""" & vbLf)
-        Process.Start("chmod", "+x " & exe).WaitForExit()
+        File.WriteAllText(exe, "#!/bin/sh" & vbLf & "echo ""$(basename ""$0"") $* ($#)"" >> ""$NAV2017_SERVICES_LOG""" & vbLf)
+        Process.Start("chmod", "+x """ & exe & """").WaitForExit()
         File.WriteAllText(Path.Combine(media, service & ".ini"), ini)
         Dim d = Global.NAV2017.My.Forms.dbcapadvanced
         d.Show()

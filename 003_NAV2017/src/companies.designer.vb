@@ -46,7 +46,7 @@ Partial Class companies
         Me.MoveUserToCompany = New System.Windows.Forms.Button
         Me.dbloginusers = New System.Windows.Forms.ListBox
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
-        Me.ToolStripToolStripProgressBar1 = New System.Windows.Forms.ToolStripProgressBar
+        Me.ToolStripProgressBar1 = New System.Windows.Forms.ToolStripProgressBar
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.Button5 = New System.Windows.Forms.Button
@@ -250,7 +250,7 @@ Partial Class companies
         '
         'StatusStrip1
         '
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripToolStripProgressBar1, Me.ToolStripStatusLabel1})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripProgressBar1, Me.ToolStripStatusLabel1})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 574)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Padding = New System.Windows.Forms.Padding(1, 0, 11, 0)
@@ -259,10 +259,10 @@ Partial Class companies
         Me.StatusStrip1.TabIndex = 104
         Me.StatusStrip1.Text = "StatusStrip1"
         '
-        'ToolStripToolStripProgressBar1
+        'ToolStripProgressBar1
         '
-        Me.ToolStripToolStripProgressBar1.Name = "ToolStripToolStripProgressBar1"
-        Me.ToolStripToolStripProgressBar1.Size = New System.Drawing.Size(100, 16)
+        Me.ToolStripProgressBar1.Name = "ToolStripProgressBar1"
+        Me.ToolStripProgressBar1.Size = New System.Drawing.Size(100, 16)
         '
         'ToolStripStatusLabel1
         '
@@ -375,7 +375,7 @@ Partial Class companies
     Friend WithEvents savechanges As System.Windows.Forms.Button
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents ToolStripToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Button5 As System.Windows.Forms.Button

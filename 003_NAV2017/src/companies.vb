@@ -219,7 +219,7 @@ Public Class companies
         End If
 
         ToolStripStatusLabel1.Text = "Backing up existing data ..."
-        ToolStripToolStripProgressBar1.Value = 20
+        ToolStripProgressBar1.Value = 20
 
         ' Update repaints the status text and progress bar before the sleep blocks the UI thread.
         ' Without it the new text would not show.
@@ -264,7 +264,7 @@ Public Class companies
         sqlString1 = "Server=" + SQLSERVER + ";Database=" + company_name + ";uid=" + sqluname + ";pwd=" + sqlpword + ";"
 
         ToolStripStatusLabel1.Text = "Committing values ..."
-        ToolStripToolStripProgressBar1.Value = 40
+        ToolStripProgressBar1.Value = 40
 
         Me.Update()
         Thread.Sleep(1000)
@@ -328,7 +328,7 @@ Public Class companies
         Con1.Close()
 
         ToolStripStatusLabel1.Text = "Operation completed successfully."
-        ToolStripToolStripProgressBar1.Value = 100
+        ToolStripProgressBar1.Value = 100
 
         Me.Enabled = True
 

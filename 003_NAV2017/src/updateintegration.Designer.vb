@@ -32,7 +32,7 @@ Partial Class updateintegration
         Me.updatebutton = New System.Windows.Forms.Button
         Me.closebutton = New System.Windows.Forms.Button
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip
-        Me.ToolStripToolStripProgressBar1 = New System.Windows.Forms.ToolStripProgressBar
+        Me.ToolStripProgressBar1 = New System.Windows.Forms.ToolStripProgressBar
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -126,7 +126,7 @@ Partial Class updateintegration
         '
         'StatusStrip1
         '
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripToolStripProgressBar1, Me.ToolStripStatusLabel1})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripProgressBar1, Me.ToolStripStatusLabel1})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 321)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Padding = New System.Windows.Forms.Padding(1, 0, 11, 0)
@@ -135,10 +135,10 @@ Partial Class updateintegration
         Me.StatusStrip1.TabIndex = 104
         Me.StatusStrip1.Text = "StatusStrip1"
         '
-        'ToolStripToolStripProgressBar1
+        'ToolStripProgressBar1
         '
-        Me.ToolStripToolStripProgressBar1.Name = "ToolStripToolStripProgressBar1"
-        Me.ToolStripToolStripProgressBar1.Size = New System.Drawing.Size(100, 16)
+        Me.ToolStripProgressBar1.Name = "ToolStripProgressBar1"
+        Me.ToolStripProgressBar1.Size = New System.Drawing.Size(100, 16)
         '
         'ToolStripStatusLabel1
         '
@@ -229,7 +229,7 @@ Partial Class updateintegration
     Friend WithEvents updatebutton As System.Windows.Forms.Button
     Friend WithEvents closebutton As System.Windows.Forms.Button
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents ToolStripToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

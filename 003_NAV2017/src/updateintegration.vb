@@ -33,7 +33,7 @@ Public Class updateintegration
         Dim v1dir As String = regsoftware.GetValue("V1HOMEDIR")
         Dim dbcapturedir As String = regsoftware.GetValue("DBCAPTUREDIR")
 
-        ToolStripToolStripProgressBar1.Value = 10
+        ToolStripProgressBar1.Value = 10
         ToolStripStatusLabel1.Text = "Copying the updated utilities and process files ..."
         Me.Update()
         CopyUpdateFolder("DbLogin", regsoftware.GetValue("DBLOGINDIR"))
@@ -41,19 +41,19 @@ Public Class updateintegration
         CopyUpdateFolder("utils", v1dir & "\utils")
         CopyUpdateFolder("Styling", v1dir & "\Styling")
 
-        ToolStripToolStripProgressBar1.Value = 50
+        ToolStripProgressBar1.Value = 50
         ToolStripStatusLabel1.Text = "Copying the updated DbArchive files ..."
         Me.Update()
         CopyUpdateFolder("DbArchive", regsoftware.GetValue("DBARCHIVEDIR"))
 
         If My.Computer.FileSystem.DirectoryExists(dbcapturedir) Then
-            ToolStripToolStripProgressBar1.Value = 70
+            ToolStripProgressBar1.Value = 70
             ToolStripStatusLabel1.Text = "DbCapture found - copying the updated DbCapture files ..."
             Me.Update()
             CopyUpdateFolder("DbCapture", dbcapturedir)
         End If
 
-        ToolStripToolStripProgressBar1.Value = 100
+        ToolStripProgressBar1.Value = 100
         ToolStripStatusLabel1.Text = "Operation complete."
         Me.Update()
     End Sub

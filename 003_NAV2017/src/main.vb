@@ -82,7 +82,7 @@ Public Class main
         Return ControlChars.Quote & s & ControlChars.Quote
     End Function
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         sql_sql_pass.PasswordChar = "*"
         browseforcsbutton.Select()
@@ -167,7 +167,7 @@ Public Class main
 
     End Sub
 
-    Private Sub browseforpdfdir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles browseforcsbutton.Click
+    Private Sub browseforcsbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles browseforcsbutton.Click
 
         OpenFileDialog1.FileName = "*.xml"
         OpenFileDialog1.ShowDialog()
@@ -712,7 +712,7 @@ Public Class main
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nextbutton.Click
+    Private Sub nextbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nextbutton.Click
         If My.Computer.FileSystem.DirectoryExists(dbcapturedir.Text) Then
             'Open the next Form and arrive at the point to run the next level of configuration and offers the user the wrappers to configure DbCapture.
             Me.Hide()

@@ -14,7 +14,7 @@ Public Class updatesystem
         Me.Visible = True
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closebutton.Click
+    Private Sub closebutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closebutton.Click
         Me.Close()
         My.Forms.splash.Close()
     End Sub

@@ -57,10 +57,9 @@ Public Class dbcapadvanced
 
     Private Sub pdfpollingapplybutton_Click(sender As Object, e As EventArgs) Handles pdfpollingapplybutton.Click
         Dim strMessage As String = "Click Yes to poll the " + Me.importfolder.Text + " directory every " + Me.pdfseconds.Text + " seconds." + vbCr + "Click No to cancel and return the settings." + vbCr
-        Dim message As String = strMessage
         Dim Buttons = MsgBoxStyle.YesNo + MsgBoxStyle.Question
         Dim Title As String = "Are you sure?"
-        Dim response As MsgBoxResult = MsgBox(message, Buttons, Title)
+        Dim response As MsgBoxResult = MsgBox(strMessage, Buttons, Title)
 
         If response = vbYes Then
             ' Every sleep below blocks the UI thread. Disabling the form and calling Update first
@@ -78,8 +77,6 @@ Public Class dbcapadvanced
             Dim k1 As RegistryKey = v1.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
             ' LOCALE is the root the shipped service files are copied from.
             Dim locale As String = k1.GetValue("LOCALE")
-            v1 = Registry.LocalMachine
-            k1 = v1.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
             Dim v1homedir As String = k1.GetValue("V1HOMEDIR")
 
             Dim fileexists As Boolean = My.Computer.FileSystem.DirectoryExists(v1homedir + "\DbCapture\DbCaptureFileWatcher")
@@ -89,7 +86,7 @@ Public Class dbcapadvanced
 
             ' The running service executable must be stopped before it is overwritten, so Shell
             ' waits for net stop to finish.
-            Shell("net stop DbCapturePDFFileWatcher", 0, True)
+            Shell("net stop DbCapturePDFFileWatcher", AppWinStyle.Hide, True)
             Threading.Thread.Sleep(3000)
 
             Try
@@ -130,7 +127,7 @@ Public Class dbcapadvanced
             End Try
             ' Shell does not wait for the install, so the following sleep lets it create the
             ' service key before its description is written.
-            Shell("""" + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.exe"" -install ""DbCapture: PDF Pickup"" """ + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini""", 2)
+            Shell("""" + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.exe"" -install ""DbCapture: PDF Pickup"" """ + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCapturePDFFileWatcher.ini""", AppWinStyle.MinimizedFocus)
             Threading.Thread.Sleep(2000)
 
             Dim regService As RegistryKey = Registry.LocalMachine
@@ -154,10 +151,9 @@ Public Class dbcapadvanced
 
     Private Sub autoexportapply_Click(sender As Object, e As EventArgs) Handles autoexportapply.Click
         Dim strMessage As String = "Click Yes to purge Exported documents older than " + Me.exporteddays.Text + " days and automatically check for and export documents in an OK state every " + Me.autookmins.Text + " minutes." + vbCr + "Click No to cancel and return the settings." + vbCr
-        Dim message As String = strMessage
         Dim Buttons = MsgBoxStyle.YesNo + MsgBoxStyle.Question
         Dim Title As String = "Are you sure?"
-        Dim response As MsgBoxResult = MsgBox(message, Buttons, Title)
+        Dim response As MsgBoxResult = MsgBox(strMessage, Buttons, Title)
 
         If response = vbYes Then
             Me.Enabled = False
@@ -171,8 +167,6 @@ Public Class dbcapadvanced
             Dim v1 As RegistryKey = Registry.LocalMachine
             Dim k1 As RegistryKey = v1.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
             Dim locale As String = k1.GetValue("LOCALE")
-            v1 = Registry.LocalMachine
-            k1 = v1.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
             Dim v1homedir As String = k1.GetValue("V1HOMEDIR")
 
             Dim fileexists As Boolean = My.Computer.FileSystem.DirectoryExists(v1homedir + "\DbCapture\DbCaptureFileWatcher")
@@ -180,7 +174,7 @@ Public Class dbcapadvanced
                 My.Computer.FileSystem.CreateDirectory(v1homedir + "\DbCapture\DbCaptureFileWatcher")
             End If
 
-            Shell("net stop DbCaptureQueueManagement", 0, True)
+            Shell("net stop DbCaptureQueueManagement", AppWinStyle.Hide, True)
             Threading.Thread.Sleep(3000)
 
             Try
@@ -204,8 +198,8 @@ Public Class dbcapadvanced
             End Try
 
             Try
-                Dim defAutoAccepttFile As String = v1homedir + "\DbCapture\defs\DbCaptureNAV_AUTOACCEPTOK.def"
-                System.IO.File.WriteAllText(defAutoAccepttFile, System.IO.File.ReadAllText(defAutoAccepttFile).Replace("C:\\V1Home", v1homedir.Replace("\", "\\")))
+                Dim defAutoAcceptFile As String = v1homedir + "\DbCapture\defs\DbCaptureNAV_AUTOACCEPTOK.def"
+                System.IO.File.WriteAllText(defAutoAcceptFile, System.IO.File.ReadAllText(defAutoAcceptFile).Replace("C:\\V1Home", v1homedir.Replace("\", "\\")))
             Catch ex As Exception
             End Try
 
@@ -223,7 +217,7 @@ Public Class dbcapadvanced
             Me.Update()
             Threading.Thread.Sleep(2000)
 
-            Shell("""" + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.exe"" -install ""DbCapture: Queue Management"" """ + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini""", 2)
+            Shell("""" + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.exe"" -install ""DbCapture: Queue Management"" """ + v1homedir + "\DbCapture\DbCaptureFileWatcher\DbCaptureQueueManagement.ini""", AppWinStyle.MinimizedFocus)
             Threading.Thread.Sleep(2000)
             Dim regService As RegistryKey = Registry.LocalMachine
             Dim regSubKeyService As RegistryKey = regService.CreateSubKey("SYSTEM\CurrentControlSet\Services\DbCaptureQueueManagement")

@@ -367,7 +367,6 @@ Public Class main
             Dim regKey As Microsoft.Win32.RegistryKey
             Dim regsoftware As RegistryKey
             regKey = Microsoft.Win32.Registry.LocalMachine
-            regKey = Microsoft.Win32.Registry.LocalMachine
 
             regsoftware = regKey.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
             regsoftware.SetValue("SQLCMD", sqlcmdlocationtb.Text)
@@ -647,7 +646,7 @@ Public Class main
 
                 'Now instantiate the application process to run as DbCapComms.exe
                 Dim sourcepath As String = dbcapturedir.Text & "\DbCapture Communications Server\DbCapComms.exe"
-                Dim destinationpath As String = dbcapturedir.text & "\DbCapture Communications Server\DbCapCommsNAV.exe"
+                Dim destinationpath As String = dbcapturedir.Text & "\DbCapture Communications Server\DbCapCommsNAV.exe"
                 My.Computer.FileSystem.CopyFile(sourcepath, destinationpath, True)
 
                 Try
@@ -727,7 +726,6 @@ Public Class main
         Dim regKey As Microsoft.Win32.RegistryKey
         Dim regsoftware As RegistryKey
 
-        regKey = Microsoft.Win32.Registry.LocalMachine
         regKey = Microsoft.Win32.Registry.LocalMachine
 
         regsoftware = regKey.CreateSubKey("SOFTWARE\JALVERIA Limited\NAV2017")

@@ -11,14 +11,14 @@ Public Class splash
 
         ' Apply writes INTEGRATE = "1", so a machine that already has the integration goes to the
         ' update options; a new machine starts the initial setup.
-        Dim regvalter As String = ""
+        Dim regvalue As String = ""
         Dim subkey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
         If Not subkey Is Nothing Then
-            regvalter = CStr(subkey.GetValue("INTEGRATE"))
+            regvalue = CStr(subkey.GetValue("INTEGRATE"))
             subkey.Close()
         End If
 
-        If regvalter = "1" Then
+        If regvalue = "1" Then
             updatesystem.Show()
         Else
             main.Show()

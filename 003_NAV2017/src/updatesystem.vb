@@ -44,7 +44,7 @@ Public Class updatesystem
         ' Start with company access selected, since the capture option may be disabled and Next
         ' acts only on a checked choice.
         companyaccesscb.Checked = True
-        Dim regvalter As String
+        Dim regvalue As String
 
         Dim RegKey As RegistryKey
         Dim subkey As RegistryKey
@@ -52,10 +52,10 @@ Public Class updatesystem
         ' The key is only read, so it is opened read-only. If it or DBCAPINSTALLED is missing, the
         ' comparison below fails and the capture option stays disabled.
         subkey = RegKey.OpenSubKey("SOFTWARE\JALVERIA Limited\NAV2017")
-        regvalter = CStr(subkey?.GetValue("DBCAPINSTALLED"))
+        regvalue = CStr(subkey?.GetValue("DBCAPINSTALLED"))
         subkey?.Close()
 
-        If regvalter = "1" Then
+        If regvalue = "1" Then
             PictureBox2.Enabled = True
             atbodbc.Enabled = True
         Else

@@ -96,7 +96,7 @@ namespace CreatePurchaseInvoice
             string OrignalString = string.Empty;
             try
             {
-                OrignalString = Encoding.ASCII.GetString(Convert.FromBase64String(Convert.ToString(EncryptedString)));
+                OrignalString = Encoding.ASCII.GetString(Convert.FromBase64String(EncryptedString));
             }
             catch { }
             return OrignalString;
@@ -209,7 +209,7 @@ namespace CreatePurchaseInvoice
             rowValue = new string[coloumName.Length];
             for (int i = 0; i < coloumName.Length; i++)
             {
-                dt.Columns.Add(new DataColumn(coloumName[i].Substring(0, coloumName[i].IndexOf(':')).ToString(), typeof(string))); ;
+                dt.Columns.Add(new DataColumn(coloumName[i].Substring(0, coloumName[i].IndexOf(':')), typeof(string)));
                 rowValue[i] = coloumName[i].Substring(coloumName[i].IndexOf(':') + 1);
             }
         }
@@ -222,7 +222,7 @@ namespace CreatePurchaseInvoice
             rowValue = new string[coloumName.Length];
             for (int i = 0; i < coloumName.Length; i++)
             {
-                ds.Tables[tableIndex].Columns.Add(new DataColumn(coloumName[i].Substring(0, coloumName[i].IndexOf(':')).ToString(), typeof(string)));
+                ds.Tables[tableIndex].Columns.Add(new DataColumn(coloumName[i].Substring(0, coloumName[i].IndexOf(':')), typeof(string)));
                 rowValue[i] = coloumName[i].Substring(coloumName[i].IndexOf(':') + 1);
             }
         }

@@ -34,8 +34,8 @@ namespace CreatePurchaseInvoice
                     string path = Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location), "Companies.xml");
                     DataSet dst = new DataSet();
                     dst.ReadXml(path);
-                    ($"Check if path {args[1].ToString()} is Exist").ToLog();
-                    if (File.Exists(args[1].ToString()))
+                    ($"Check if path {args[1]} is Exist").ToLog();
+                    if (File.Exists(args[1]))
                     {
                         "Initial Purchase Invoice".ToLog();
                         "initial Purchase Invoice Service".ToLog();
@@ -67,7 +67,7 @@ namespace CreatePurchaseInvoice
                         string CompanyNameInheader = Uri.EscapeDataString(CompanyName);
                         "Assign URL of Web Service".ToLog();
                         service.Url = System.Configuration.ConfigurationManager.AppSettings["url"].ToString().Replace("COMPANY_NAME", CompanyNameInheader);
-                        (String.Format("Parsing XML File: {0}", args[1].ToString())).ToLog();
+                        (String.Format("Parsing XML File: {0}", args[1])).ToLog();
                         DataSet ds = new DataSet();
                         "Converting XML Files to Dataset while".ToLog();
                         ds.ReadXml(args[1]);

@@ -52,7 +52,7 @@ namespace getDocument
             string OriginalString = string.Empty;
             try
             {
-                OriginalString = Encoding.ASCII.GetString(Convert.FromBase64String(Convert.ToString(EncryptedString)));
+                OriginalString = Encoding.ASCII.GetString(Convert.FromBase64String(EncryptedString));
             }
             catch
             {
@@ -131,7 +131,7 @@ namespace getDocument
             rowValue = new string[coloumName.Length];
             for (int i = 0; i < coloumName.Length; i++)
             {
-                dt.Columns.Add(new DataColumn(coloumName[i].Substring(0, coloumName[i].IndexOf(':')).ToString(), typeof(string)));
+                dt.Columns.Add(new DataColumn(coloumName[i].Substring(0, coloumName[i].IndexOf(':')), typeof(string)));
                 rowValue[i] = coloumName[i].Substring(coloumName[i].IndexOf(':') + 1);
             }
         }
@@ -141,7 +141,7 @@ namespace getDocument
             rowValue = new string[coloumName.Length];
             for (int i = 0; i < coloumName.Length; i++)
             {
-                ds.Tables[tableIndex].Columns.Add(new DataColumn(coloumName[i].Substring(0, coloumName[i].IndexOf(':')).ToString(), typeof(string)));
+                ds.Tables[tableIndex].Columns.Add(new DataColumn(coloumName[i].Substring(0, coloumName[i].IndexOf(':')), typeof(string)));
                 rowValue[i] = coloumName[i].Substring(coloumName[i].IndexOf(':') + 1);
             }
         }

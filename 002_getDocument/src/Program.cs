@@ -60,8 +60,7 @@ namespace getDocument
 
                     pinV_ws.Url = Properties.Settings.Default.getDocument_SystemService_Create_Purchase_Invoice_Service.Replace("ReplaceWithAPercentEncodedCompanyName", Uri.EscapeDataString(CompanyName));
 
-                    Create_Purchase_Invoice pinv = new Create_Purchase_Invoice();
-                    pinv = pinV_ws.Read(args[1]);
+                    Create_Purchase_Invoice pinv = pinV_ws.Read(args[1]);
                     "Check if Invoice are present in the system.".ToLog();
                     if (pinv == null)
                     {
@@ -130,7 +129,7 @@ namespace getDocument
                             }
 
                             "Assign Byte Array Result".ToLog();
-                            ByteResult = ByteResult.ToArray().Skip(4).ToArray();
+                            ByteResult = ByteResult.Skip(4).ToArray();
                             "Skip 4 Bytes from Downloaded Files Bytes".ToLog();
                             "Converting and decompressing  File Bytes".ToLog();
                             var bytes = new byte[] { };

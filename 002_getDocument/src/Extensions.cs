@@ -199,14 +199,14 @@ namespace getDocument
             }
 
             var filePath = ConfigurationManager.AppSettings["LogFilePath"].ToString() + @"\" + DateTime.Now.ToString("yyyy_MM_dd") + ".log";
-            string parta = "[" + DateTime.Now.ToString("MM/dd/yyyy hh:mm:ss:tt") + "] ";
+            string addDate = "[" + DateTime.Now.ToString("MM/dd/yyyy hh:mm:ss:tt") + "] ";
             if (!File.Exists(filePath))
             {
-                File.WriteAllText(filePath, parta + Content + Environment.NewLine, Encoding.UTF8);
+                File.WriteAllText(filePath, addDate + Content + Environment.NewLine, Encoding.UTF8);
             }
             else
             {                
-                File.AppendAllText(filePath, parta + Content + Environment.NewLine, Encoding.UTF8);
+                File.AppendAllText(filePath, addDate + Content + Environment.NewLine, Encoding.UTF8);
             }
         }
 

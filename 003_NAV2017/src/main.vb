@@ -489,7 +489,7 @@ Public Class main
             Try
                 Dim startInfoEDMPrint = New ProcessStartInfo()
                 startInfoEDMPrint.FileName = v1dir.Text & "\Process\EDMPrintManagement\EDMPrintManagement.exe"
-                startInfoEDMPrint.Arguments = " -name EDMPrintManagement -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\BCPRINTING directory and any files created by clicking the 'Print Barcode' button on any supported Dyncamics NAV Page are then printed to the designated printer as specified in the BCPRINTER.ini file." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Print Management" & Chr(34) & " " & Chr(34) & v1dir.Text & "\Process\EDMPrintManagement\EDMPrintManagement.ini" & Chr(34)
+                startInfoEDMPrint.Arguments = " -name EDMPrintManagement -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\BCPRINTING directory and any files created by clicking the 'Print Barcode' button on any supported Dyncamics NAV Page are then printed to the designated printer as specified in the BCPRINTER.ini file." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Print Management" & Chr(34) & " " & Quote(v1dir.Text & "\Process\EDMPrintManagement\EDMPrintManagement.ini")
                 startInfoEDMPrint.WindowStyle = ProcessWindowStyle.Hidden
 
                 Process.Start(startInfoEDMPrint)
@@ -523,7 +523,7 @@ Public Class main
             Try
                 Dim startInfoEDMOutBound = New ProcessStartInfo()
                 startInfoEDMOutBound.FileName = v1dir.Text & "\Process\EDMOutBoundManagement\EDMOutBoundManagement.exe"
-                startInfoEDMOutBound.Arguments = " -name EDMOutBoundManagement -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\OUTBOUND directory and any PDF files tagged for email delivery." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Outbound Management" & Chr(34) & " " & Chr(34) & v1dir.Text & "\Process\EDMOutBoundManagement\EDMOutBoundManagement.ini" & Chr(34)
+                startInfoEDMOutBound.Arguments = " -name EDMOutBoundManagement -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\OUTBOUND directory and any PDF files tagged for email delivery." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Outbound Management" & Chr(34) & " " & Quote(v1dir.Text & "\Process\EDMOutBoundManagement\EDMOutBoundManagement.ini")
                 startInfoEDMOutBound.WindowStyle = ProcessWindowStyle.Hidden
                 Process.Start(startInfoEDMOutBound)
             Catch ex As Exception
@@ -553,7 +553,7 @@ Public Class main
 
                 Dim startInfoEDMImport = New ProcessStartInfo()
                 startInfoEDMImport.FileName = v1dir.Text & "\Process\EDMImport\EDMImport.exe"
-                startInfoEDMImport.Arguments = " -name EDMImport -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\EDMIMPORT directory (accessible to clients via a share) and any images copied into the automatically created sub-directories is archived against the Transaction / Vendor / Customer." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Import Service" & Chr(34) & " " & Chr(34) & v1dir.Text & "\Process\EDMImport\EDMImport.ini" & Chr(34)
+                startInfoEDMImport.Arguments = " -name EDMImport -desc " & Chr(34) & "This service periodically polls the " & v1dir.Text & "\EDMIMPORT directory (accessible to clients via a share) and any images copied into the automatically created sub-directories is archived against the Transaction / Vendor / Customer." & Chr(34) & " -install " & Chr(34) & "DbArchive: EDM Import Service" & Chr(34) & " " & Quote(v1dir.Text & "\Process\EDMImport\EDMImport.ini")
                 startInfoEDMImport.WindowStyle = ProcessWindowStyle.Hidden
                 Process.Start(startInfoEDMImport)
 
@@ -583,7 +583,7 @@ Public Class main
             Try
                 Dim startInfoEDMNativeAttachmentsArchive = New ProcessStartInfo()
                 startInfoEDMNativeAttachmentsArchive.FileName = v1dir.Text & "\Process\NativeAttachments\NativeAttachments.exe"
-                startInfoEDMNativeAttachmentsArchive.Arguments = " -name EDMNativeAttachments -desc " & Chr(34) & "This service periodically polls the Dynamics NAV database for native attachments to the supported transactions and when found, archives them automatically in DbArchive" & Chr(34) & " -install " & Chr(34) & "DbArchive: Native Document Archiving" & Chr(34) & " " & Chr(34) & v1dir.Text & "\Process\NativeAttachments\NativeAttachments.ini" & Chr(34)
+                startInfoEDMNativeAttachmentsArchive.Arguments = " -name EDMNativeAttachments -desc " & Chr(34) & "This service periodically polls the Dynamics NAV database for native attachments to the supported transactions and when found, archives them automatically in DbArchive" & Chr(34) & " -install " & Chr(34) & "DbArchive: Native Document Archiving" & Chr(34) & " " & Quote(v1dir.Text & "\Process\NativeAttachments\NativeAttachments.ini")
                 startInfoEDMNativeAttachmentsArchive.WindowStyle = ProcessWindowStyle.Hidden
                 Process.Start(startInfoEDMNativeAttachmentsArchive)
 
